@@ -70,11 +70,14 @@ Public Class Form1
         ' A stored path of "0" marks the first run. The address is opened once in the default
         ' browser, and the save folder defaults to the Desktop.
         If My.Settings.ruta = "0" Then
-            Dim miproceso As New Process
-            With miproceso
-                .StartInfo.FileName = "http://galsatia.example/datos/contador/index.php?add=1"
-                .Start()
-            End With
+            Try
+                Dim miproceso As New Process
+                With miproceso
+                    .StartInfo.FileName = "http://galsatia.example/datos/contador/index.php?add=1"
+                    .Start()
+                End With
+            Catch ex As Exception
+            End Try
             ruta = System.Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
             txtruta.Text = ruta
             My.Settings.ruta = txtruta.Text

@@ -1,0 +1,17 @@
+#!/usr/bin/env bash
+# Builds the program and its tests, then runs the tests under Mono on a display of their own.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+dotnet build tests/Deskgo30.Tests.vbproj -nologo -v quiet
+runner="$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
+work=$(mktemp -d)
+trap 'rm -rf "$work"' EXIT
+export MONO_IOMAP=all XDG_DATA_HOME="$work" XDG_CONFIG_HOME="$work"
+status=0
+xvfb-run -a mono "$runner" tests/bin/Debug/net48/Deskgo30.Tests.dll -parallel none -noshadow | tee "$work/out" || status=$?
+# The runner's summary, as a plain closing line.
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$work/out" |
+  while read -r total errors failed skipped; do
+    echo "tests: $((total - errors - failed - skipped)) passed, $((errors + failed)) failed, $skipped skipped"
+  done
+exit $status
