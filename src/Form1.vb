@@ -155,6 +155,7 @@ Public Class Form1
             ' Leer la respuesta en un string
             sr = New StreamReader(response.GetResponseStream())
             page = sr.ReadToEnd()
+            sr.Close()
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -574,8 +575,8 @@ Public Class Form1
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         Try
-            ' This steps back only from page 2 or higher.
-            If pag > 1 Then
+            ' This steps back only from the second page (pag 1) or higher.
+            If pag > 0 Then
                 pag -= 1
 
                 PictureBox1.Visible = True

@@ -1,6 +1,8 @@
+Imports System.Collections.Generic
 Imports System.Diagnostics
-Imports System.IO
+Imports System.Linq
 Imports System.Net
+Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Threading
 Imports Deskgo_3._0
@@ -8,9 +10,15 @@ Imports Ajustes = Deskgo_3._0.My.MySettings
 
 ''' <summary>
 ''' What the tests share: a fresh start of the program's settings, its main window shown, the
-''' window messages pumped until a condition holds, and events raised as a user's input raises them.
+''' window messages pumped until a condition holds, events raised as a user's input raises them,
+''' the music site's stand-in, and the message boxes read and closed as a user closes them.
 ''' </summary>
 Module Ayuda
+    ''' <summary>The texts of the message boxes closed so far.</summary>
+    ReadOnly Property Avisos As New List(Of String)
+    ReadOnly vigilante As New Timer(AddressOf CerrarAvisos, Nothing, 200, 200)
+    ReadOnly sitio As New Lazy(Of Integer)(AddressOf IniciarSitio)
+
     ''' <summary>Clears the saved settings, as on a first run, and opens the main window.</summary>
     Function AbrirNuevo() As Form1
         Ajustes.Default.Reset()
@@ -29,7 +37,7 @@ Module Ayuda
     Sub Esperar(ByVal condicion As Func(Of Boolean), Optional ByVal segundos As Integer = 20)
         Dim reloj = Stopwatch.StartNew()
         Do Until condicion()
-            If reloj.Elapsed.TotalSeconds > segundos Then Throw New TimeoutException("the window did not get there")
+            If reloj.Elapsed.TotalSeconds > segundos Then Throw New TimeoutException("the window did not get there; messages: " & String.Join(" / ", Avisos))
             Application.DoEvents()
             Thread.Sleep(20)
         Loop
@@ -38,5 +46,43 @@ Module Ayuda
     ''' <summary>Raises a control's event through its protected On... method, as input raises it.</summary>
     Sub Lanzar(ByVal control As Object, ByVal metodo As String, ByVal args As EventArgs)
         control.GetType().GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, {args.GetType()}, Nothing).Invoke(control, {args})
+    End Sub
+
+    ''' <summary>Sets WebRequest's proxy to the music site's stand-in, started once.</summary>
+    Sub ConSitio()
+        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", sitio.Value)
+    End Sub
+
+    Private Function IniciarSitio() As Integer
+        Dim libre As New TcpListener(IPAddress.Loopback, 0)
+        libre.Start()
+        Dim puerto = CType(libre.LocalEndpoint, IPEndPoint).Port
+        libre.Stop()
+        Dim servidor As New Thread(Sub() goear.Servidor.Main({puerto.ToString()}))
+        servidor.IsBackground = True
+        servidor.Start()
+        Esperar(Function()
+                    Try
+                        Using prueba As New TcpClient("127.0.0.1", puerto)
+                            Return True
+                        End Using
+                    Catch ex As SocketException
+                        Return False
+                    End Try
+                End Function)
+        Return puerto
+    End Function
+
+    Private Sub CerrarAvisos(ByVal estado As Object)
+        Try
+            For Each aviso In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                SyncLock Avisos
+                    Avisos.Add(CStr(aviso.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(aviso)))
+                End SyncLock
+                aviso.Invoke(New MethodInvoker(AddressOf aviso.Close))
+            Next
+        Catch ex As Exception
+            ' A box that closed meanwhile is read again on the next tick.
+        End Try
     End Sub
 End Module
