@@ -608,6 +608,7 @@ Public Class Form1
     Private Sub repcola_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles reproducidas.SelectedIndexChanged
         Try
             mp3 = url_reproducidas.Items.Item(reproducidas.SelectedIndex)
+            nombre = reproducidas.SelectedItem
             Call reproducir()
         Catch ex As Exception
 
@@ -910,7 +911,6 @@ Public Class Form1
 
             nombre = nombre_cola.SelectedItem
             mp3 = cola_rep.SelectedItem
-            kola_actual += 1
             Call reproducir()
             ' Timer3 is disabled after one step, so each media end advances once.
             Timer3.Enabled = False
@@ -921,9 +921,11 @@ Public Class Form1
     End Sub
 
     Private Sub limpiar_Click(sender As System.Object, e As System.EventArgs) Handles limpiar.Click
-        ' Both lists are cleared together to keep their indexes paired.
+        ' Both lists are cleared together to keep their indexes paired, and the next track added
+        ' is the first.
         cola_rep.Items.Clear()
         nombre_cola.Items.Clear()
+        kola_actual = 0
     End Sub
 
     Private Sub nombre_cola_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles nombre_cola.SelectedIndexChanged

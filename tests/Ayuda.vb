@@ -33,6 +33,21 @@ Module Ayuda
         Return ventana
     End Function
 
+    ''' <summary>
+    ''' Opens the window on fresh settings with the mode and save folder given, and lists the
+    ''' results for the words.
+    ''' </summary>
+    Function Buscar(ByVal palabras As String, ByVal modo As String, Optional ByVal carpeta As String = "0") As Form1
+        Ajustes.Default.Reset()
+        Ajustes.Default.modo = modo
+        Ajustes.Default.ruta = carpeta
+        Dim ventana = Abrir()
+        ventana.TextBox1.Text = palabras
+        ventana.busk.PerformClick()
+        Esperar(Function() ventana.estado.Text = "Resultados cargados")
+        Return ventana
+    End Function
+
     ''' <summary>Pumps the window messages until the condition holds; fails after the seconds given.</summary>
     Sub Esperar(ByVal condicion As Func(Of Boolean), Optional ByVal segundos As Integer = 20)
         Dim reloj = Stopwatch.StartNew()
@@ -46,6 +61,12 @@ Module Ayuda
     ''' <summary>Raises a control's event through its protected On... method, as input raises it.</summary>
     Sub Lanzar(ByVal control As Object, ByVal metodo As String, ByVal args As EventArgs)
         control.GetType().GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, {args.GetType()}, Nothing).Invoke(control, {args})
+    End Sub
+
+    ''' <summary>Clicks a row of the results with the left button.</summary>
+    Sub Pulsar(ByVal ventana As Form1, ByVal fila As Integer)
+        ventana.resultlist.Items(fila).Focused = True
+        Lanzar(ventana.resultlist, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
     End Sub
 
     ''' <summary>Sets WebRequest's proxy to the music site's stand-in, started once.</summary>

@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Linq
 Imports Deskgo_3._0
-Imports Ajustes = Deskgo_3._0.My.MySettings
 
 Public Class DescargaTests
     Implements IDisposable
@@ -17,22 +16,10 @@ Public Class DescargaTests
         Directory.Delete(carpeta, True)
     End Sub
 
-    ''' <summary>Opens the window saving into a folder of its own, and lists the results for the words.</summary>
-    Private Function Buscar(ByVal palabras As String) As Form1
-        Ajustes.Default.Reset()
-        Ajustes.Default.ruta = carpeta
-        Dim ventana = Abrir()
-        ventana.TextBox1.Text = palabras
-        ventana.busk.PerformClick()
-        Esperar(Function() ventana.estado.Text = "Resultados cargados")
-        Return ventana
-    End Function
-
     <Fact>
     Public Sub UnClicEnModoDescargaGuardaLaPista()
-        Using ventana = Buscar("rain")
-            ventana.resultlist.Items(0).Focused = True
-            Lanzar(ventana.resultlist, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+        Using ventana = Buscar("rain", "desk", carpeta)
+            Pulsar(ventana, 0)
             Esperar(Function() ventana.desklist.Items.Contains("Rain Song"))
             Assert.Equal(96000, New FileInfo(Path.Combine(carpeta, "Rain Song.mp3")).Length)
             Assert.Equal("Rain Song  Descargado correctamente", ventana.estado.Text)
@@ -41,7 +28,7 @@ Public Class DescargaTests
 
     <Fact>
     Public Sub CancelarBorraElArchivoYSigueLaCola()
-        Using ventana = Buscar("arrantzale")
+        Using ventana = Buscar("arrantzale", "desk", carpeta)
             For Each fila In {1, 2}
                 ventana.resultlist.Items(fila).Focused = True
                 ventana.descargar_tool.PerformClick()

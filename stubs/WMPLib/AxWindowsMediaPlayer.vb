@@ -67,7 +67,11 @@ Namespace AxWMPLib
             Dim medio As Stream
             Try
                 If origen.StartsWith("http", StringComparison.OrdinalIgnoreCase) Then
-                    medio = WebRequest.Create(origen).GetResponse().GetResponseStream()
+                    Dim peticion = WebRequest.Create(origen)
+                    ' The control has an HTTP client of its own: its connections leave the
+                    ' program's free.
+                    peticion.ConnectionGroupName = "WMPLib"
+                    medio = peticion.GetResponse().GetResponseStream()
                 Else
                     medio = New FileStream(origen, FileMode.Open, FileAccess.Read)
                 End If
@@ -103,6 +107,12 @@ Namespace AxWMPLib
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             e.Graphics.Clear(Color.Black)
             TextRenderer.DrawText(e.Graphics, playState.ToString() & vbCrLf & direccion, Font, ClientRectangle, Color.White, TextFormatFlags.WordBreak)
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            ' A closed player stops what it plays.
+            Interlocked.Increment(vuelta)
+            MyBase.Dispose(disposing)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
