@@ -933,7 +933,6 @@ Partial Class Form1
         'español
         '
         Me.español.AutoSize = True
-        Me.español.Checked = True
         Me.español.Location = New System.Drawing.Point(43, 44)
         Me.español.Name = "español"
         Me.español.Size = New System.Drawing.Size(70, 17)

@@ -266,7 +266,7 @@ Public Class Form1
 
     End Sub ' PROCEDIMIENTO BÚSQUEDA
 
-    Private Sub txtruta_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtruta_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtruta.TextChanged
         Try
             ruta = txtruta.Text
             My.Settings.ruta = ruta

@@ -11,10 +11,10 @@ Imports Ajustes = Deskgo_3._0.My.MySettings
 ''' <summary>
 ''' What the tests share: a fresh start of the program's settings, its main window shown, the
 ''' window messages pumped until a condition holds, events raised as a user's input raises them,
-''' the music site's stand-in, and the message boxes read and closed as a user closes them.
+''' the music site's stand-in, and the message boxes and dialogs read and closed as a user closes them.
 ''' </summary>
 Module Ayuda
-    ''' <summary>The texts of the message boxes closed so far.</summary>
+    ''' <summary>The texts of the message boxes closed so far; a dialog is closed with its accept button.</summary>
     ReadOnly Property Avisos As New List(Of String)
     ReadOnly vigilante As New Timer(AddressOf CerrarAvisos, Nothing, 200, 200)
     ReadOnly sitio As New Lazy(Of Integer)(AddressOf IniciarSitio)
@@ -96,11 +96,14 @@ Module Ayuda
 
     Private Sub CerrarAvisos(ByVal estado As Object)
         Try
-            For Each aviso In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                SyncLock Avisos
-                    Avisos.Add(CStr(aviso.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(aviso)))
-                End SyncLock
-                aviso.Invoke(New MethodInvoker(AddressOf aviso.Close))
+            For Each aviso In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                Dim texto = aviso.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                If texto IsNot Nothing Then
+                    SyncLock Avisos
+                        Avisos.Add(CStr(texto.GetValue(aviso)))
+                    End SyncLock
+                End If
+                aviso.Invoke(New MethodInvoker(Sub() If aviso.AcceptButton IsNot Nothing Then aviso.AcceptButton.PerformClick() Else aviso.Close()))
             Next
         Catch ex As Exception
             ' A box that closed meanwhile is read again on the next tick.
