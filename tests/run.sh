@@ -7,8 +7,18 @@ runner="$(dotnet nuget locals global-packages --list | sed 's/^global-packages: 
 work=$(mktemp -d)
 trap 'rm -rf "$work"' EXIT
 export MONO_IOMAP=all XDG_DATA_HOME="$work" XDG_CONFIG_HOME="$work"
+run() {
+  xvfb-run -a mono "$runner" tests/bin/Debug/net48/Deskgo30.Tests.dll -parallel none -noshadow | tee "$work/out"
+}
 status=0
-xvfb-run -a mono "$runner" tests/bin/Debug/net48/Deskgo30.Tests.dll -parallel none -noshadow | tee "$work/out" || status=$?
+run || status=$?
+# The program writes its controls from worker threads, and libgdiplus is not thread-safe: now and
+# then Mono aborts in native code (134, or 139 on a segmentation fault). Such a run goes once more.
+if [ $status -eq 134 ] || [ $status -eq 139 ]; then
+  echo "mono aborted in native code; running the tests once more"
+  status=0
+  run || status=$?
+fi
 # The runner's summary, as a plain closing line.
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$work/out" |
   while read -r total errors failed skipped; do
