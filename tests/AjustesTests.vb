@@ -28,9 +28,10 @@ Public Class AjustesTests
         Directory.Delete(carpeta, True)
     End Sub
 
-    Private Function Abierto() As String
+    ''' <summary>What the test's explorer was asked to open, a line each.</summary>
+    Private Function Abierto() As String()
         Dim registro = Path.Combine(carpeta, "abierto.txt")
-        Return If(File.Exists(registro), File.ReadAllText(registro), "")
+        Return If(File.Exists(registro), File.ReadAllLines(registro), {})
     End Function
 
     <Fact>
@@ -71,7 +72,7 @@ Public Class AjustesTests
             Assert.Equal(carpeta, Ajustes.Default.ruta)
             ventana.TabControl1.SelectedIndex = 1
             ventana.Button2.PerformClick()
-            Esperar(Function() Abierto() = carpeta & vbLf)
+            Esperar(Function() Abierto().SequenceEqual({carpeta}))
         End Using
     End Sub
 
@@ -93,10 +94,10 @@ Public Class AjustesTests
             For n = 0 To ventana.ComboBox1.Items.Count - 1
                 ventana.ComboBox1.SelectedIndex = n
             Next
-            Esperar(Function() Abierto().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length = 4)
+            Esperar(Function() Abierto().Length = 4)
             ' Shell doesn't wait, so the four may write in any order.
             Assert.Equal({"http://galsatia.example", "http://galsatia.example/deskgo_linux", "http://galsatia.example/deskgo_linux", "http://galsatia.example/opinion/"},
-                         Abierto().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).OrderBy(Function(a) a, StringComparer.Ordinal))
+                         Abierto().OrderBy(Function(a) a, StringComparer.Ordinal))
         End Using
     End Sub
 End Class

@@ -43,10 +43,16 @@ Module Ayuda
         Ajustes.Default.ruta = carpeta
         Dim ventana = Abrir()
         ventana.TextBox1.Text = palabras
-        ventana.busk.PerformClick()
-        Esperar(Function() ventana.estado.Text = "Resultados cargados")
+        Cargar(ventana, AddressOf ventana.busk.PerformClick)
         Return ventana
     End Function
+
+    ''' <summary>Runs a search step and waits until its results are loaded.</summary>
+    Sub Cargar(ByVal ventana As Form1, ByVal paso As Action)
+        ventana.estado.Text = ""
+        paso()
+        Esperar(Function() ventana.estado.Text = "Resultados cargados")
+    End Sub
 
     ''' <summary>Pumps the window messages until the condition holds; fails after the seconds given.</summary>
     Sub Esperar(ByVal condicion As Func(Of Boolean), Optional ByVal segundos As Integer = 20)

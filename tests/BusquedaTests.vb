@@ -6,13 +6,6 @@ Public Class BusquedaTests
         ConSitio()
     End Sub
 
-    ''' <summary>Runs a search step and waits until its results are loaded.</summary>
-    Private Shared Sub Cargar(ByVal ventana As Form1, ByVal paso As Action)
-        ventana.estado.Text = ""
-        paso()
-        Esperar(Function() ventana.estado.Text = "Resultados cargados")
-    End Sub
-
     Private Shared Function Titulos(ByVal ventana As Form1) As String()
         Return ventana.resultlist.Items.Cast(Of ListViewItem)().Select(Function(fila) fila.Text).ToArray()
     End Function

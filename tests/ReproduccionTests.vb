@@ -16,6 +16,14 @@ Public Class ReproduccionTests
                     ventana.AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying)
     End Sub
 
+    ''' <summary>Adds the result rows given to the play list through the context menu.</summary>
+    Private Shared Sub Encolar(ByVal ventana As Form1, ByVal ParamArray filas As Integer())
+        For Each fila In filas
+            ventana.resultlist.Items(fila).Focused = True
+            ventana.cola_tool.PerformClick()
+        Next
+    End Sub
+
     <Fact>
     Public Sub ReproducirUnResultado()
         Using ventana = Buscar("luna", "rep")
@@ -33,20 +41,14 @@ Public Class ReproduccionTests
     <Fact>
     Public Sub LaListaEsperaYSigueAlAcabarLaPistaYConSiguiente()
         Using ventana = Buscar("harbour", "rep")
-            For Each fila In {0, 1}
-                ventana.resultlist.Items(fila).Focused = True
-                ventana.cola_tool.PerformClick()
-            Next
+            Encolar(ventana, 0, 1)
             Assert.Equal({"Rain Song", "Harbour Lights"}, ventana.nombre_cola.Items.Cast(Of String)().ToArray())
             EsperarQueSuene(ventana, "Rain Song", "blu0001")
             Esperar(Function() ventana.AxWindowsMediaPlayer1.URL = Sonido & "blu0002", 15)
             EsperarQueSuene(ventana, "Harbour Lights", "blu0002")
             ventana.TextBox1.Text = "agosto"
-            ventana.estado.Text = ""
-            ventana.busk.PerformClick()
-            Esperar(Function() ventana.estado.Text = "Resultados cargados")
-            ventana.resultlist.Items(0).Focused = True
-            ventana.cola_tool.PerformClick()
+            Cargar(ventana, AddressOf ventana.busk.PerformClick)
+            Encolar(ventana, 0)
             ventana.TabControl1.SelectedIndex = 2
             ventana.cola_boton.PerformClick()
             EsperarQueSuene(ventana, "Luna de Agosto", "sol0001")
@@ -56,10 +58,7 @@ Public Class ReproduccionTests
     <Fact>
     Public Sub LimpiarListaYEmpezarOtra()
         Using ventana = Buscar("arrantzale", "rep")
-            For Each fila In {0, 2}
-                ventana.resultlist.Items(fila).Focused = True
-                ventana.cola_tool.PerformClick()
-            Next
+            Encolar(ventana, 0, 2)
             EsperarQueSuene(ventana, "Itsasoa", "arr0001")
             ventana.TabControl1.SelectedIndex = 2
             ventana.cola_boton.PerformClick()
@@ -69,8 +68,7 @@ Public Class ReproduccionTests
             ventana.limpiar.PerformClick()
             Assert.Empty(ventana.nombre_cola.Items)
             Assert.Empty(ventana.cola_rep.Items)
-            ventana.resultlist.Items(4).Focused = True
-            ventana.cola_tool.PerformClick()
+            Encolar(ventana, 4)
             EsperarQueSuene(ventana, "Gaueko Kanta", "arr0005")
         End Using
     End Sub
