@@ -647,13 +647,14 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' deskest is "libre" when idle and "okup" while a download runs. Each tick starts at most one
-    ''' queued item, because the Do always exits after the first pass. The timer keeps polling every
-    ''' 80 ms.
+    ''' deskest is "libre" when idle and "okup" while a download runs. DownloadComplete sets it back
+    ''' before BackgroundWorker1 has finished, so a tick also waits until the worker is no longer
+    ''' busy. Each tick starts at most one queued item, because the Do always exits after the first
+    ''' pass. The timer keeps polling every 80 ms.
     ''' </summary>
     Private Sub Timer2_Tick(sender As System.Object, e As System.EventArgs) Handles Timer2.Tick
         Try
-            If deskest = "libre" Then
+            If deskest = "libre" AndAlso Not BackgroundWorker1.IsBusy Then
 
                 Do Until cola.Items.Count = 0
 
