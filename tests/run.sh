@@ -5,10 +5,14 @@ cd "$(dirname "$0")/.."
 dotnet build tests/Deskgo30.Tests.vbproj -nologo -v quiet
 runner="$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 work=$(mktemp -d)
-trap 'rm -rf "$work"' EXIT
-export MONO_IOMAP=all XDG_DATA_HOME="$work" XDG_CONFIG_HOME="$work"
+# A virtual display of the tests' own: Xvfb writes its number once it takes connections.
+Xvfb -displayfd 3 -screen 0 1024x768x24 -nolisten tcp 3>"$work/display" 2>/dev/null &
+xvfb=$!
+trap 'kill $xvfb; rm -rf "$work"' EXIT
+until [ -s "$work/display" ]; do kill -0 $xvfb; sleep 0.1; done
+export DISPLAY=":$(cat "$work/display")" MONO_IOMAP=all XDG_DATA_HOME="$work" XDG_CONFIG_HOME="$work"
 run() {
-  xvfb-run -a mono "$runner" tests/bin/Debug/net48/Deskgo30.Tests.dll -parallel none -noshadow | tee "$work/out"
+  mono "$runner" tests/bin/Debug/net48/Deskgo30.Tests.dll -parallel none -noshadow | tee "$work/out"
 }
 status=0
 run || status=$?
