@@ -55,9 +55,10 @@ Namespace AxWMPLib
                 Return direccion
             End Get
             Set(ByVal value As String)
-                direccion = If(value, "")
+                Dim origen = If(value, "")
+                direccion = origen
                 Dim esta As Integer = Interlocked.Increment(vuelta)
-                Dim lector As New Thread(Sub() Reproducir(direccion, esta))
+                Dim lector As New Thread(Sub() Reproducir(origen, esta))
                 lector.IsBackground = True
                 lector.Start()
             End Set
