@@ -75,6 +75,14 @@ Module Ayuda
         Lanzar(ventana.resultlist, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
     End Sub
 
+    ''' <summary>Takes an entry of the results' context menu on each row given, one after another.</summary>
+    Sub ElegirEnMenu(ByVal ventana As Form1, ByVal opcion As ToolStripMenuItem, ByVal ParamArray filas As Integer())
+        For Each fila In filas
+            ventana.resultlist.Items(fila).Focused = True
+            opcion.PerformClick()
+        Next
+    End Sub
+
     ''' <summary>Sets WebRequest's proxy to the music site's stand-in, started once.</summary>
     Sub ConSitio()
         WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", sitio.Value)

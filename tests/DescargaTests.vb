@@ -29,10 +29,7 @@ Public Class DescargaTests
     <Fact>
     Public Sub CancelarBorraElArchivoYSigueLaCola()
         Using ventana = Buscar("arrantzale", "desk", carpeta)
-            For Each fila In {1, 2}
-                ventana.resultlist.Items(fila).Focused = True
-                ventana.descargar_tool.PerformClick()
-            Next
+            ElegirEnMenu(ventana, ventana.descargar_tool, 1, 2)
             Esperar(Function() ventana.Label10.Text = "Mendiko Haizea" AndAlso ventana.ProgressBar1.Value > 0)
             Avisos.Clear()
             ventana.Button3.PerformClick()

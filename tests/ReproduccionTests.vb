@@ -16,14 +16,6 @@ Public Class ReproduccionTests
                     ventana.AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying)
     End Sub
 
-    ''' <summary>Adds the result rows given to the play list through the context menu.</summary>
-    Private Shared Sub Encolar(ByVal ventana As Form1, ByVal ParamArray filas As Integer())
-        For Each fila In filas
-            ventana.resultlist.Items(fila).Focused = True
-            ventana.cola_tool.PerformClick()
-        Next
-    End Sub
-
     <Fact>
     Public Sub ReproducirUnResultado()
         Using ventana = Buscar("luna", "rep")
@@ -31,8 +23,7 @@ Public Class ReproduccionTests
             EsperarQueSuene(ventana, "Luna de Agosto", "sol0001")
             Assert.Equal(2, ventana.TabControl1.SelectedIndex)
             Assert.Equal("Playing", ventana.currentStateLabel.Text)
-            ventana.resultlist.Items(1).Focused = True
-            ventana.reprod_tool.PerformClick()
+            ElegirEnMenu(ventana, ventana.reprod_tool, 1)
             EsperarQueSuene(ventana, "Noche de Luna", "sol0003")
             Assert.Equal({"Luna de Agosto", "Noche de Luna"}, ventana.reproducidas.Items.Cast(Of String)().ToArray())
         End Using
@@ -41,14 +32,14 @@ Public Class ReproduccionTests
     <Fact>
     Public Sub LaListaEsperaYSigueAlAcabarLaPistaYConSiguiente()
         Using ventana = Buscar("harbour", "rep")
-            Encolar(ventana, 0, 1)
+            ElegirEnMenu(ventana, ventana.cola_tool, 0, 1)
             Assert.Equal({"Rain Song", "Harbour Lights"}, ventana.nombre_cola.Items.Cast(Of String)().ToArray())
             EsperarQueSuene(ventana, "Rain Song", "blu0001")
             Esperar(Function() ventana.AxWindowsMediaPlayer1.URL = Sonido & "blu0002", 15)
             EsperarQueSuene(ventana, "Harbour Lights", "blu0002")
             ventana.TextBox1.Text = "agosto"
             Cargar(ventana, AddressOf ventana.busk.PerformClick)
-            Encolar(ventana, 0)
+            ElegirEnMenu(ventana, ventana.cola_tool, 0)
             ventana.TabControl1.SelectedIndex = 2
             ventana.cola_boton.PerformClick()
             EsperarQueSuene(ventana, "Luna de Agosto", "sol0001")
@@ -58,7 +49,7 @@ Public Class ReproduccionTests
     <Fact>
     Public Sub LimpiarListaYEmpezarOtra()
         Using ventana = Buscar("arrantzale", "rep")
-            Encolar(ventana, 0, 2)
+            ElegirEnMenu(ventana, ventana.cola_tool, 0, 2)
             EsperarQueSuene(ventana, "Itsasoa", "arr0001")
             ventana.TabControl1.SelectedIndex = 2
             ventana.cola_boton.PerformClick()
@@ -68,7 +59,7 @@ Public Class ReproduccionTests
             ventana.limpiar.PerformClick()
             Assert.Empty(ventana.nombre_cola.Items)
             Assert.Empty(ventana.cola_rep.Items)
-            Encolar(ventana, 4)
+            ElegirEnMenu(ventana, ventana.cola_tool, 4)
             EsperarQueSuene(ventana, "Gaueko Kanta", "arr0005")
         End Using
     End Sub
