@@ -9,7 +9,7 @@ Public Class Form1
     Dim url As String
     Dim ruta As String
     Dim i = 0
-    Dim mp3 As String
+    Dim mp3 As String = ""
     Dim pag As Integer = 0
     Dim nombre As String
     Dim idiom As String
@@ -323,6 +323,7 @@ Public Class Form1
 
         Dim request As HttpWebRequest
         Dim response As HttpWebResponse
+        Dim fs As FileStream = Nothing
         Try
             request = CType(WebRequest.Create(Label11.Text), HttpWebRequest)
             response = CType(request.GetResponse(), HttpWebResponse)
@@ -341,7 +342,7 @@ Public Class Form1
             'lanzamos el evento de cambio de caracteristicas de la descarga en el hilo principal
             Invoke(New ChangeTextsSafe(AddressOf ChangeTexts), length, CType(0, Integer), CType(0, Integer), CType(0, Double))
             'Objeto encargado de escribir el fichero de salida
-            Dim fs As New FileStream(whereToSave, System.IO.FileMode.Create)
+            fs = New FileStream(whereToSave, System.IO.FileMode.Create)
             Dim totalReaded As Integer = 0
 
 
@@ -369,7 +370,7 @@ Public Class Form1
                 'Actualizamos el contador de descarga
                 totalReaded += readed
                 'Calculamos el porcentaje descargado
-                Dim percent As Short = Math.Round(((totalReaded * 100) / length), 0)
+                Dim percent As Short = Math.Round(((totalReaded * 100L) / length), 0)
                 'Lanzamos el evento en el hilo principal de actualización de la barra y caracteristicas
                 Invoke(New ChangeTextsSafe(AddressOf ChangeTexts), length, totalReaded, percent, speed)
                 'Si hemos terminado salimos
@@ -407,7 +408,10 @@ Public Class Form1
             Invoke(New DownloadCompleteSafe(AddressOf DownloadComplete), False)
 
         Catch ex As Exception
-
+            'Un error de lectura o escritura cierra la descarga como cancelada, y la cola sigue
+            response.Close()
+            If fs IsNot Nothing Then fs.Close()
+            Invoke(New DownloadCompleteSafe(AddressOf DownloadComplete), True)
         End Try
     End Sub 'HILO GESTIÓN DESCARGAS
 

@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Linq
 Imports Deskgo_3._0
+Imports Ajustes = Deskgo_3._0.My.MySettings
 
 Public Class DescargaTests
     Implements IDisposable
@@ -39,5 +40,47 @@ Public Class DescargaTests
             Assert.Equal(128000, New FileInfo(Path.Combine(carpeta, "Lanbroa.mp3")).Length)
             Assert.DoesNotContain("Mendiko Haizea", ventana.desklist.Items.Cast(Of String)())
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnErrorAlGuardarAcabaLaDescargaYSigueLaCola()
+        Using ventana = Buscar("arrantzale", "desk", Path.Combine(carpeta, "no hay"))
+            Avisos.Clear()
+            ElegirEnMenu(ventana, ventana.descargar_tool, 2)
+            Esperar(Function() Avisos.Contains("Download aborted"))
+            ventana.FolderBrowserDialog1.SelectedPath = carpeta
+            ventana.rutero.PerformClick()
+            ElegirEnMenu(ventana, ventana.descargar_tool, 2)
+            Esperar(Function() ventana.desklist.Items.Contains("Lanbroa"))
+            Assert.Equal(128000, New FileInfo(Path.Combine(carpeta, "Lanbroa.mp3")).Length)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnaFilaVaciaNoAtascaLaCola()
+        Ajustes.Default.Reset()
+        Ajustes.Default.ruta = carpeta
+        Using ventana = Abrir()
+            Avisos.Clear()
+            Pulsar(ventana, 0)
+            ' The queue's three lists stay paired, or Timer2 fails on every tick.
+            Assert.Equal(ventana.cola.Items.Count, ventana.coladesk.Items.Count)
+            Esperar(Function() Avisos.Contains("Download aborted"))
+            Assert.Empty(ventana.cola.Items)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnaPistaDeMasDe21MBSeDescargaEntera()
+        goear.Servidor.Pausa = 0
+        Try
+            Using ventana = Buscar("lejanos", "desk", carpeta)
+                Pulsar(ventana, 0)
+                Esperar(Function() ventana.desklist.Items.Contains("Viaje Largo"), 120)
+                Assert.Equal(22080000, New FileInfo(Path.Combine(carpeta, "Viaje Largo.mp3")).Length)
+            End Using
+        Finally
+            goear.Servidor.Pausa = 125
+        End Try
     End Sub
 End Class

@@ -12,6 +12,8 @@ Public Module Servidor
     Const PorPagina As Integer = 5
     ''' <summary>A sound file is sent at 64 KB a second, in blocks of an eighth of a second.</summary>
     Const Bloque As Integer = 8192
+    ''' <summary>The pause after each block, in milliseconds; 0 sends a file as fast as it goes.</summary>
+    Public Pausa As Integer = 125
 
     Class Pista
         Public Id, Titulo, Artista, Duracion As String
@@ -121,7 +123,7 @@ Public Module Servidor
             Dim n = CInt(Math.Min(Bloque, quedan))
             red.Write(buffer, 0, n)
             quedan -= n
-            Thread.Sleep(125)
+            Thread.Sleep(Pausa)
         Loop
     End Sub
 End Module
