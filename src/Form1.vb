@@ -471,7 +471,7 @@ Public Class Form1
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
 
-            If resultlist.FocusedItem.Index > -1 Then
+            If resultlist.FocusedItem IsNot Nothing AndAlso resultlist.FocusedItem.Index > -1 Then
                 ' RadioButton1 is the download action. Its tab is index 1, and the player tab is
                 ' index 2.
                 If RadioButton1.Checked = True Then

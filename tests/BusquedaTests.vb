@@ -32,6 +32,8 @@ Public Class BusquedaTests
             Assert.Empty(ventana.resultlist.Items)
             Assert.False(ventana.mas.Visible)
             Assert.True(ventana.Button1.Visible)
+            Lanzar(ventana.resultlist, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+            Assert.Equal(0, ventana.TabControl1.SelectedIndex)
         End Using
     End Sub
 
