@@ -532,8 +532,9 @@ Public Class Form1
 
     Private Sub rutero_Click(sender As System.Object, e As System.EventArgs) Handles rutero.Click
         Try
-            FolderBrowserDialog1.ShowDialog()
-            ruta = FolderBrowserDialog1.SelectedPath
+            If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                ruta = FolderBrowserDialog1.SelectedPath
+            End If
             If ruta <> "" Then
                 txtruta.Text = ruta
             End If

@@ -80,6 +80,11 @@ Public Class AjustesTests
     Public Sub ExaminarEligeLaCarpeta()
         Using ventana = AbrirNuevo()
             ventana.TabControl1.SelectedIndex = 1
+            Dim antes = ventana.txtruta.Text
+            Cancelar = True
+            ventana.rutero.PerformClick()
+            Cancelar = False
+            Assert.Equal(antes, Ajustes.Default.ruta)
             ventana.FolderBrowserDialog1.SelectedPath = carpeta
             ventana.rutero.PerformClick()
             Assert.Equal(carpeta, ventana.txtruta.Text)

@@ -16,6 +16,8 @@ Imports Ajustes = Deskgo_3._0.My.MySettings
 Module Ayuda
     ''' <summary>The texts of the message boxes closed so far; a dialog is closed with its accept button.</summary>
     ReadOnly Property Avisos As New List(Of String)
+    ''' <summary>While set, a dialog is closed with its cancel button instead.</summary>
+    Property Cancelar As Boolean
     ReadOnly vigilante As New Timer(AddressOf CerrarAvisos, Nothing, 200, 200)
     ReadOnly sitio As New Lazy(Of Integer)(AddressOf IniciarSitio)
 
@@ -117,7 +119,8 @@ Module Ayuda
                         Avisos.Add(CStr(texto.GetValue(aviso)))
                     End SyncLock
                 End If
-                aviso.Invoke(New MethodInvoker(Sub() If aviso.AcceptButton IsNot Nothing Then aviso.AcceptButton.PerformClick() Else aviso.Close()))
+                Dim boton = If(Cancelar, aviso.CancelButton, aviso.AcceptButton)
+                aviso.Invoke(New MethodInvoker(Sub() If boton IsNot Nothing Then boton.PerformClick() Else aviso.Close()))
             Next
         Catch ex As Exception
             ' A box that closed meanwhile is read again on the next tick.
