@@ -899,7 +899,6 @@ Public Class Form1
                 nombre = nombre_cola.Items.Item(kola_actual)
                 mp3 = cola_rep.Items.Item(kola_actual)
                 nombre_cola.SelectedIndex = kola_actual
-                Call reproducir()
             End If
         Catch
         End Try
@@ -917,7 +916,6 @@ Public Class Form1
 
             nombre = nombre_cola.SelectedItem
             mp3 = cola_rep.SelectedItem
-            Call reproducir()
             ' Timer3 is disabled after one step, so each media end advances once.
             Timer3.Enabled = False
         Catch ex As Exception

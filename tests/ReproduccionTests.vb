@@ -43,6 +43,7 @@ Public Class ReproduccionTests
             ventana.TabControl1.SelectedIndex = 2
             ventana.cola_boton.PerformClick()
             EsperarQueSuene(ventana, "Luna de Agosto", "sol0001")
+            Assert.Equal({"Harbour Lights", "Luna de Agosto"}, ventana.reproducidas.Items.Cast(Of String)().SkipWhile(Function(t) t = "Rain Song"))
         End Using
     End Sub
 
