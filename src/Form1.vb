@@ -146,9 +146,10 @@ Public Class Form1
 
         Try
             ' Preparando la solicitud y recogiendo la respuesta del servidor
-            Dim kanta = TextBox1.Text.Replace(" ", "-")
-            ' Spaces become hyphens, and pag is appended as the page number. Example: "deep
-            ' purple" on page 2 requests search/deep-purple/2.
+            Dim kanta = Uri.EscapeDataString(TextBox1.Text.Replace(" ", "-"))
+            ' Spaces become hyphens, the rest is escaped, and pag is appended as the page number.
+            ' Example: "deep purple" on page 2 requests search/deep-purple/2, and "ac/dc" on page 0
+            ' requests search/ac%2Fdc/0.
             request = CType(WebRequest.Create("http://www.goear.com/search/" & kanta & "/" & pag), HttpWebRequest)
             response = CType(request.GetResponse(), HttpWebResponse)
 
