@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Linq
 Imports Deskgo_3._0
-Imports Ajustes = Deskgo_3._0.My.MySettings
 
 Public Class DescargaTests
     Implements IDisposable
@@ -58,9 +57,7 @@ Public Class DescargaTests
 
     <Fact>
     Public Sub UnaFilaVaciaNoAtascaLaCola()
-        Ajustes.Default.Reset()
-        Ajustes.Default.ruta = carpeta
-        Using ventana = Abrir()
+        Using ventana = AbrirNuevo()
             Avisos.Clear()
             Pulsar(ventana, 0)
             ' The queue's three lists stay paired, or Timer2 fails on every tick.
@@ -72,6 +69,7 @@ Public Class DescargaTests
 
     <Fact>
     Public Sub UnaPistaDeMasDe21MBSeDescargaEntera()
+        Dim pausa = goear.Servidor.Pausa
         goear.Servidor.Pausa = 0
         Try
             Using ventana = Buscar("lejanos", "desk", carpeta)
@@ -80,7 +78,7 @@ Public Class DescargaTests
                 Assert.Equal(22080000, New FileInfo(Path.Combine(carpeta, "Viaje Largo.mp3")).Length)
             End Using
         Finally
-            goear.Servidor.Pausa = 125
+            goear.Servidor.Pausa = pausa
         End Try
     End Sub
 End Class
