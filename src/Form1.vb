@@ -210,17 +210,17 @@ Public Class Form1
                 posicio_a_extraer = page.IndexOf("<span class=""group"">", i) + 20
                 final = page.IndexOf("</span>", posicio_a_extraer)
                 tamano = final - posicio_a_extraer
-                lvwLista.SubItems.Add((page.Substring(posicio_a_extraer, tamano)))
+                lvwLista.SubItems.Add(page.Substring(posicio_a_extraer, tamano))
 
                 posicio_a_extraer = page.IndexOf("<li class=""length radius_3"">", i) + 28
                 final = page.IndexOf("</li>", posicio_a_extraer)
                 tamano = final - posicio_a_extraer
-                lvwLista.SubItems.Add((page.Substring(posicio_a_extraer, tamano)))
+                lvwLista.SubItems.Add(page.Substring(posicio_a_extraer, tamano))
 
                 posicio_a_extraer = page.IndexOf("<li class=""kbps radius_3"">", i) + 26
                 final = page.IndexOf("<abbr", posicio_a_extraer)
                 tamano = final - posicio_a_extraer
-                lvwLista.SubItems.Add((page.Substring(posicio_a_extraer, tamano)))
+                lvwLista.SubItems.Add(page.Substring(posicio_a_extraer, tamano))
                 resultlist.Items.Add(lvwLista)
 
                 ' The next row's search starts after this row's kbps field, so each field is taken
@@ -341,7 +341,7 @@ Public Class Form1
             'recogemos el tamaño de la descarga
             Dim length As Long = response.ContentLength
             'lanzamos el evento de cambio de caracteristicas de la descarga en el hilo principal
-            Invoke(New ChangeTextsSafe(AddressOf ChangeTexts), length, CType(0, Integer), CType(0, Integer), CType(0, Double))
+            Invoke(New ChangeTextsSafe(AddressOf ChangeTexts), length, 0, 0, 0.0)
             'Objeto encargado de escribir el fichero de salida
             fs = New FileStream(whereToSave, System.IO.FileMode.Create)
             Dim totalReaded As Integer = 0
@@ -708,10 +708,9 @@ Public Class Form1
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        Dim link As String = ComboBox1.Text
         ' The cases must match the ComboBox1 item texts exactly, including the trailing space in
         ' "Deskgo windows terminal ".
-        Select Case link
+        Select Case ComboBox1.Text
             Case "Deskgo linux terminal"
                 Shell("explorer http://galsatia.example/deskgo_linux")
             Case "Deskgo windows terminal "
