@@ -35,7 +35,7 @@ Public Class Form1
     ''' </summary>
     Dim kola_actual As Integer = 0
     ''' <summary>
-    ''' The last play-state number reported by the player. 3 means Playing.
+    ''' The last play-state number reported by the player.
     ''' </summary>
     Dim estado_play As Integer = 0
 
@@ -165,8 +165,7 @@ Public Class Form1
         End Try
 
 
-        ' Nothing converts to 0 for an Integer, so this exits on an empty page.
-        If page.Length = Nothing Then
+        If page.Length = 0 Then
             Exit Sub
         End If
 
@@ -599,9 +598,9 @@ Public Class Form1
 
     Private Sub TextBox1_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         Try
-            ' 13 is the Enter key, which triggers the search.
+            ' The Enter key triggers the search.
             Select Case Asc(e.KeyChar)
-                Case 13
+                Case Keys.Enter
                     Call busk_Click(sender, e)
             End Select
         Catch ex As Exception
@@ -875,8 +874,8 @@ Public Class Form1
         Try
             If nombre_cola.Items.Count > 0 Then
 
-                ' State 3 is Playing. While a track plays, the added one only waits in the queue.
-                If estado_play = 3 Then
+                ' While a track plays, the added one only waits in the queue.
+                If estado_play = WMPPlayState.wmppsPlaying Then
                 Else
                     nombre = nombre_cola.Items.Item(kola_actual)
                     mp3 = cola_rep.Items.Item(kola_actual)
