@@ -610,7 +610,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub repcola_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles reproducidas.SelectedIndexChanged
+    Private Sub reproducidas_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles reproducidas.SelectedIndexChanged
         Try
             mp3 = url_reproducidas.Items.Item(reproducidas.SelectedIndex)
             nombre = reproducidas.SelectedItem
@@ -946,8 +946,8 @@ Public Class Form1
 
     Private Sub añadir(ByVal nombre As String, ByVal mp3 As String)
 
-        ' reproducidas and url_reproducidas stay paired by index. repcola_SelectedIndexChanged
-        ' reads the URL at the selected name's index.
+        ' reproducidas and url_reproducidas stay paired by index.
+        ' reproducidas_SelectedIndexChanged reads the URL at the selected name's index.
         reproducidas.Items.Add(nombre)
         url_reproducidas.Items.Add(mp3)
         Call añadir_web(nombre)
