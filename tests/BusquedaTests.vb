@@ -39,9 +39,7 @@ Public Class BusquedaTests
 
     <Fact>
     Public Sub MasYMenosCambianDePagina()
-        Using ventana = AbrirNuevo()
-            ventana.TextBox1.Text = "arrantzale"
-            Cargar(ventana, AddressOf ventana.busk.PerformClick)
+        Using ventana = Buscar("arrantzale", "desk")
             Assert.Equal({"Itsasoa", "Mendiko Haizea", "Lanbroa", "Ilargia", "Gaueko Kanta"}, Titulos(ventana))
             Cargar(ventana, AddressOf ventana.mas.PerformClick)
             Assert.Equal({"Ibaiertzean", "Azken Dantza"}, Titulos(ventana))
